@@ -15,6 +15,135 @@ Module Define
         无作用
         总数
     End Enum
+    ''' <summary>
+    ''' Alarm words 2 to 8: member k names bit k, in the order AlarmName's English branch gives.
+    ''' </summary>
+    Public Enum JianKong2
+        发电过压
+        发电欠压
+        发电过频
+        发电欠频
+        保留4
+        保留5
+        保留6
+        母排过压
+        母排欠压
+        母排过频
+        母排欠频
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
+    Public Enum JianKong3
+        电压同步就绪
+        频率同步就绪
+        相位同步就绪
+        保留3
+        保留4
+        保留5
+        保留6
+        保留7
+        保留8
+        保留9
+        保留10
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
+    Public Enum JianKong4
+        保留0
+        保留1
+        保留2
+        保留3
+        保留4
+        保留5
+        保留6
+        保留7
+        保留8
+        保留9
+        保留10
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
+    Public Enum JianKong5
+        禁止合闸输入口状态
+        保留1
+        保留2
+        保留3
+        保留4
+        保留5
+        保留6
+        保留7
+        保留8
+        保留9
+        保留10
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
+    Public Enum JianKong6
+        保留0
+        保留1
+        保留2
+        保留3
+        保留4
+        保留5
+        保留6
+        保留7
+        保留8
+        保留9
+        保留10
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
+    Public Enum JianKong7
+        保留0
+        保留1
+        保留2
+        保留3
+        保留4
+        保留5
+        保留6
+        保留7
+        保留8
+        保留9
+        保留10
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
+    Public Enum JianKong8
+        保留0
+        保留1
+        保留2
+        保留3
+        保留4
+        保留5
+        保留6
+        保留7
+        保留8
+        保留9
+        保留10
+        保留11
+        保留12
+        保留13
+        保留14
+        保留15
+    End Enum
     Public ToolStripTB4 As Boolean
     Public Curve_Type As Byte
     Public Curve_Caption As String
