@@ -131,6 +131,11 @@ Module Device
         End SyncLock
     End Function
 
+    Public Sub StopModule()
+        Procs.Last().Kill()
+        Procs.Last().WaitForExit(5000)
+    End Sub
+
     Public Sub StopAll()
         For Each P In Procs
             Try
