@@ -56,7 +56,10 @@ Module Dialogs
     Private Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
         If ClickCancel AndAlso Global.HSM300.My.MyProject.Forms.FrmMain.Button1.Visible Then
             ClickCancel = False
-            Global.HSM300.My.MyProject.Forms.FrmMain.Button1.PerformClick()
+            ' Clicked from the message loop, not from inside this tick, so that the tick can
+            ' answer the box that the click opens.
+            Dim Main = Global.HSM300.My.MyProject.Forms.FrmMain
+            Main.BeginInvoke(New MethodInvoker(AddressOf Main.Button1.PerformClick))
         End If
         For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf Open Is InPW AndAlso Open.Visible Then
@@ -68,7 +71,7 @@ Module Dialogs
                 Dim Buttons As Button() = Open.GetType().GetField("buttons", Flags).GetValue(Open)
                 Buttons = Buttons.Where(Function(b) b IsNot Nothing).ToArray()
                 Texts.Add(Text)
-                Dim Chosen = If(Buttons.FirstOrDefault(Function(b) b.DialogResult = Answer), Buttons(Buttons.Length - 1))
+                Dim Chosen = If(Buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString()), Buttons(Buttons.Length - 1))
                 Chosen.PerformClick()
             End If
         Next

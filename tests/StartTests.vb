@@ -3,6 +3,7 @@ Public Class StartTests
     Public Sub WorksReadsTheInitFileAndSetsUpThePortAndTimer()
         Program.WriteInit(Baud:="19200")
         Ui.Run(Sub()
+                   If COM.IsOpen Then COM.Close()
                    Global.HSM300.My.MyProject.Forms.FrmMain = Nothing
                    Works()
                    Dim Main = Global.HSM300.My.MyProject.Forms.FrmMain
