@@ -125,8 +125,6 @@ Partial Class FrmMain
         '
         Me.ToolStripTextBox4.Name = "ToolStripTextBox4"
         Me.ToolStripTextBox4.ReadOnly = True
-        Me.ToolStripTextBox4.AutoSize = False
-        Me.ToolStripTextBox4.Size = New System.Drawing.Size(130, 25)
         Me.ToolStripTextBox4.Visible = False
         '
         'ToolStripProgressBar1
