@@ -189,8 +189,8 @@ Public Class MyControl
     ''' Brings the numeric box and the result text in step with the track bar.
     ''' </summary>
     Private Sub ShowResult()
-        Dim Num As Double = myTrackBar1.Value / mScale
-        If CDec(Num) >= NumBox.Minimum And CDec(Num) <= NumBox.Maximum Then NumBox.Value = CDec(myTrackBar1.Value) / mScale
+        Dim Num As Decimal = CDec(myTrackBar1.Value) / mScale
+        If Num >= NumBox.Minimum And Num <= NumBox.Maximum Then NumBox.Value = Num
         Select Case mStyle
             Case CVType.百分比显示
                 LblResult.Text = Num & mUnit & " = " & Math.Round(Num * mInit / 100, 2) & mUnitInit
