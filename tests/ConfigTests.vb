@@ -15,12 +15,6 @@ Public Class ConfigTests
         Return Bus.Concat(Gens).Concat({"66=" & Reg66}).ToArray()
     End Function
 
-    Private Shared ReadOnly Property Main As FrmMain
-        Get
-            Return Global.HSM300.My.MyProject.Forms.FrmMain
-        End Get
-    End Property
-
     ''' <summary>
     ''' Connects, then asks for a read as the user does and runs the step that serves it.
     ''' </summary>

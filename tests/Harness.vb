@@ -37,18 +37,17 @@ Module Ui
 End Module
 
 ''' <summary>
-''' Answers the program's modal dialogs while a test runs: message boxes with Answer (or their
-''' only button), the password dialog with Password, and clicks Cancel (Button1) when asked to.
+''' Answers the program's modal dialogs while a test runs: message boxes with Yes (or their
+''' last button), the password dialog with Password, and clicks Cancel (Button1) when asked to.
 ''' </summary>
 Module Dialogs
     Public Texts As New List(Of String)
-    Public Answer As DialogResult = DialogResult.Yes
     Public Password As String = ""
     Public ClickCancel As Boolean
     Private WithEvents Watch As System.Windows.Forms.Timer
 
     Public Sub Start()
-        Texts.Clear() : Answer = DialogResult.Yes : Password = "" : ClickCancel = False
+        Texts.Clear() : Password = "" : ClickCancel = False
         If Watch Is Nothing Then Watch = New System.Windows.Forms.Timer With {.Interval = 50}
         Watch.Start()
     End Sub
@@ -71,7 +70,7 @@ Module Dialogs
                 Dim Buttons As Button() = Open.GetType().GetField("buttons", Flags).GetValue(Open)
                 Buttons = Buttons.Where(Function(b) b IsNot Nothing).ToArray()
                 Texts.Add(Text)
-                Dim Chosen = If(Buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString()), Buttons(Buttons.Length - 1))
+                Dim Chosen = If(Buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes"), Buttons(Buttons.Length - 1))
                 Chosen.PerformClick()
             End If
         Next
@@ -155,6 +154,12 @@ End Module
 ''' forms, the step machine at 0, and the main window shown as the program shows it.
 ''' </summary>
 Module Program
+    Public ReadOnly Property Main As FrmMain
+        Get
+            Return Global.HSM300.My.MyProject.Forms.FrmMain
+        End Get
+    End Property
+
     Public Sub WriteInit(Optional ByVal Baud As String = "9600", Optional ByVal Lang As String = "0")
         File.WriteAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Init.ini"),
                            {"模块=HSM300", "语言=" & Lang, "端口=" & Device.Port, "波特率=" & Baud,

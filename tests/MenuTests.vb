@@ -4,12 +4,6 @@
 Public Class MenuTests
     Implements IDisposable
 
-    Private Shared ReadOnly Property Main As FrmMain
-        Get
-            Return Global.HSM300.My.MyProject.Forms.FrmMain
-        End Get
-    End Property
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Device.StopAll()
     End Sub
