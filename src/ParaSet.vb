@@ -122,17 +122,17 @@ Module ParaSet
                                 "090 保留", "091 保留", "092 保留", "093 保留", "094 保留", _
                                 "095 保留", "096 保留", "097 保留", "098 保留", "099 保留", "100 保留"}
 
-    Public Output_E() As String = {"000 Not Used", "001 Speed Raise Output", "002 Speed Raise Output", "003 Volt Raise Output", "004 Volt Drop Output", _
+    Public Output_E() As String = {"000 Not Used", "001 Speed Raise Output", "002 Speed Drop Output", "003 Volt Raise Output", "004 Volt Drop Output", _
                                 "005 Close Gen Output", "006 Open Gen Output", "007 Generator OK", "008 Common Alarm", "009 Common Warning", _
                                 "010 Common Trip", "011 Common Trip and Stop", "012 Engine Start", "013 Engine Stop", "014 Power Supply High", _
                                 "015 Power Supply Low", "016 Input 1 Active", "017 Input 2 Active", "018 Input 3 Active", "019 Input 4 Active", _
                                 "020 Input 5 Active", "021 Input 6 Active", "022 Reserved", "023 Reserved", "024 Reserved", _
                                 "025 Reserved", "026 Gen Over Freq 1", "027 Gen Over Freq 2", "028 Gen Over Freq 3", "029 Gen Over Volt 1", _
                                 "030 Gen Over Volt 2", "031 Gen Under Freq 1", "032 Gen Under Freq 2", "033 Gen Under Freq 3", "034 Gen Under Volt 1", _
-                                "035 Gen Under Volt 2", "036 Gen Under Volt 3", "037 Gen Loss Of Phase", "038 Gen PhaseSeq Wrong", "039 Gen Over Freq 1", _
-                                "040 Gen Over Freq 2", "041 Gen Over Freq 3", "042 Gen Under Freq 1", "043 Gen Under Freq 2", "044 Gen Under Freq 3", _
-                                "045 Gen Over Volt 1", "046 Gen Over Volt 2", "047 Gen Over Volt 3", "048 Gen Under Volt 1", "049 Gen Under Volt 2", _
-                                "050 Gen Under Volt 3", "051 Over Power 1", "052 Over Power 2", "053 Reverse Power 1", "054 Reverse Power 2", _
+                                "035 Gen Under Volt 2", "036 Gen Under Volt 3", "037 Gen Loss Of Phase", "038 Gen PhaseSeq Wrong", "039 Bus Over Freq 1", _
+                                "040 Bus Over Freq 2", "041 Bus Over Freq 3", "042 Bus Under Freq 1", "043 Bus Under Freq 2", "044 Bus Under Freq 3", _
+                                "045 Bus Over Volt 1", "046 Bus Over Volt 2", "047 Bus Over Volt 3", "048 Bus Under Volt 1", "049 Bus Under Volt 2", _
+                                "050 Bus Under Volt 3", "051 Over Power 1", "052 Over Power 2", "053 Reverse Power 1", "054 Reverse Power 2", _
                                 "055 Over Current 1", "056 Over Current 2", "057 Over Current 3", "058 Over Current 4", "059 Fail to Sync", _
                                 "060 Fail to Close", "061 Fail to Open", "062 Generator Load", "063 HC1 ACK Output", "064 HC2 ACK Output", _
                                 "065 HC3 ACK Output", "066 Failure To Start", "067 Manual Mode", "068 Semi Mode", "069 Auto Mode", _
@@ -272,7 +272,7 @@ Module ParaSet
     Public DisCurve As Curve
 
 
-    Public EngState_C() As String = {"待机", "起动输出", "起动等待", "带载稳定", "等待带载", "瞬态故障", "正常运行", "停机等待"}
+    Public EngState_C() As String = {"待机", "起动输出", "起动等待", "带载稳定", "等待带载", "瞬态故障", "正常运行", "停机等待", "停机怠速", "得电停机保持", "停机等待", "停机失败"}
     Public EngState_E() As String = {"Standby", "Crank", "Crank Wait", "Loading Stable", "Wait For Load", "Transient Fault", "Running Normal", "Wait For Stop", "Stop Idle", "ETS Hold", "Wait For Stop", "Stop Failure"}
     Public RemoteStartState_C() As String = {"无", "开机", "停机"}
     Public RemoteStartState_E() As String = {"No", "Start", "Stop"}
@@ -283,9 +283,9 @@ Module ParaSet
     Public Start_Stop_State_C() As String = {"开机延时", "开机等待延时", "停机延时"}
     Public Start_Stop_State_E() As String = {"Start Delay", "Start Wait", "Stop Delay"}
     Public ATSState_C() As String = {"等待合闸", "合闸延时", "等待合闸输入", "已合闸", "等待分闸", "分闸延时", "等待分闸输入", "已分闸"}
-    Public ATSState_E() As String = {"Wait For Close", "Closing", "Wait For Closed", "Closed", "Wait For Opened", "Opening", "Wait For Opened", "Opened"}
+    Public ATSState_E() As String = {"Wait For Close", "Closing", "Wait For Closed", "Closed", "Wait For Open", "Opening", "Wait For Opened", "Opened"}
     Public Key_Output_C() As String = {"0 不使用", "1 起动按键", "2 停机按键", "3 复位按键", "4 消音按键", "5 机旁模式按键", "6 遥控模式按键"}
-    Public Key_Output_E() As String = {"0 No Used", "1 Start Key", "2 Stop Key", "3 Closed Key", "4 Silencer Key", "5 Locale Mode Key", "6 Remote Mode Key"}
+    Public Key_Output_E() As String = {"0 No Used", "1 Start Key", "2 Stop Key", "3 Reset Key", "4 Silencer Key", "5 Locale Mode Key", "6 Remote Mode Key"}
 
     ''' <summary>
     ''' VB declares the upper bound, so these hold four elements (0 to 3) and OPS_C/OPS_E hold eight
