@@ -141,7 +141,7 @@ Module Initial_Value
 
             ' Entries 80 to 95.
             AddNum = AddNum + 16
-            GetActionName(AddNum + 0) = "禁止合闸输入口状态"
+            GetActionName(AddNum + 0) = "Inhibit Close Input Status"
             GetActionName(AddNum + 1) = "Reserved"
             GetActionName(AddNum + 2) = "Reserved"
             GetActionName(AddNum + 3) = "Reserved"
@@ -318,7 +318,7 @@ Module Initial_Value
             GetName(AddNum + 1) = "保留"
             GetName(AddNum + 2) = "保留"
             GetName(AddNum + 3) = "保留"
-            GetName(AddNum + 4) = "通信停止位设置"
+            GetName(AddNum + 4) = "保留"
             GetName(AddNum + 5) = "保留"
             GetName(AddNum + 6) = "保留"
             GetName(AddNum + 7) = "保留"
@@ -351,7 +351,8 @@ Module Initial_Value
         ElseIf InitValue(1) = 1 Then    '英文显示
 
             ' AddNum is 0 here, because it is only set inside the other branch. These lines land
-            ' in slots 1 to 21 of the genset section.
+            ' in slots 0 to 27 of the genset section.
+            GetName(AddNum + 0) = "AC System"
             GetName(AddNum + 1) = "Rated Voltage(V)"
             GetName(AddNum + 2) = "Rated Frequency(Hz)"
             GetName(AddNum + 3) = "PT Fitted"
@@ -373,6 +374,12 @@ Module Initial_Value
             GetName(AddNum + 19) = "Under Frequency Value "
             GetName(AddNum + 20) = "Under Frequency Return Value "
             GetName(AddNum + 21) = "Under Frequency Delay(s)"
+            GetName(AddNum + 22) = "Reserved"
+            GetName(AddNum + 23) = "Reserved"
+            GetName(AddNum + 24) = "Reserved"
+            GetName(AddNum + 25) = "Reserved"
+            GetName(AddNum + 26) = "Reserved"
+            GetName(AddNum + 27) = "Reserved"
 
             '------------------------------------------------------------------------------------
             'BUS 电压限制设置 
@@ -399,6 +406,12 @@ Module Initial_Value
             GetName(AddNum + 19) = "Under Frequency Value "
             GetName(AddNum + 20) = "Under Frequency Return Value "
             GetName(AddNum + 21) = "Under Frequency Delay(s)"
+            GetName(AddNum + 22) = "Reserved"
+            GetName(AddNum + 23) = "Reserved"
+            GetName(AddNum + 24) = "Reserved"
+            GetName(AddNum + 25) = "Reserved"
+            GetName(AddNum + 26) = "Reserved"
+            GetName(AddNum + 27) = "Reserved"
             '------------------------------------------------------------------------------------
             AddNum = 56
             GetName(AddNum + 0) = "Reserved"

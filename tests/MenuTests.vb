@@ -36,6 +36,7 @@ Public Class MenuTests
                    Assert.Equal("Bus Settings", Main.TreeView1.Nodes(1).Text)
                    Assert.Equal("Rated Voltage", CType(Main.fr, Frm_Gens).MyControl1.CName)
                    Assert.Equal(MainsType_E(0), CType(Main.fr, Frm_Gens).ComboBox1.Text)
+                   Assert.Equal("AC System", GetName(0))
                    Main.ReadConfigButton.PerformClick()
                End Sub)
         Assert.Equal({"You make sure read the configuration?"}, Dialogs.Texts)
