@@ -273,10 +273,10 @@ xxx:
                 FrmMain.fr.Enabled = True
                 String_To_IndataConfig()
                 ' The device config is reread right before writing, so WriteConfig compares
-                ' against current device values.
+                ' against current device values; a failed reread cancels the write.
                 ComCmd.RModeConfig = True
                 If ReadModConfig() = False Then
-                    WorkNum = 0
+                    WorkNum = 0 : CancelFlag = 0
                 Else
                     InData.CopyTo(ModConfig, 0)
                     Config_To_String(1)

@@ -10,12 +10,15 @@ Public Class PollTests
 
     <Fact>
     Public Sub TicksConnectPollAndReconnectWhenTheModuleStopsAnswering()
-        Program.Fresh(Seeds:={"66=20", "5=1234"})
+        Program.Fresh(Seeds:={"66=20", "5=1234", "1416=77"})
         Program.Tick(3)
         Assert.Equal(2, WorkNum)
         Assert.Equal(20, RealTimeData(66))
         Assert.Equal(1234, RealTimeData(5))
         Assert.Equal(1234, BitData(5))
+        ModConfig(91) = 0
+        Program.Tick()
+        Assert.Equal(77, ModConfig(91))
         Ui.Run(Sub() Assert.Equal("HSM300V1.0.0", Global.HSM300.My.MyProject.Forms.FrmMain.Text))
         Device.StopModule()
         Program.Tick()
