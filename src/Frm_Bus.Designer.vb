@@ -28,48 +28,48 @@ Partial Class Frm_Bus
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.Panel24 = New System.Windows.Forms.Panel
         Me.Label4 = New System.Windows.Forms.Label
-        Me.MyControl32 = New My_Control_Library.MyControl
-        Me.MyControl31 = New My_Control_Library.MyControl
-        Me.MyControl30 = New My_Control_Library.MyControl
+        Me.MyControl32 = New HSM300.MyControl
+        Me.MyControl31 = New HSM300.MyControl
+        Me.MyControl30 = New HSM300.MyControl
         Me.ComboBox4 = New System.Windows.Forms.ComboBox
         Me.CheckBox24 = New System.Windows.Forms.CheckBox
         Me.Pnl_Grop_3 = New System.Windows.Forms.Panel
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Panel23 = New System.Windows.Forms.Panel
         Me.Label3 = New System.Windows.Forms.Label
-        Me.MyControl29 = New My_Control_Library.MyControl
-        Me.MyControl28 = New My_Control_Library.MyControl
-        Me.MyControl27 = New My_Control_Library.MyControl
+        Me.MyControl29 = New HSM300.MyControl
+        Me.MyControl28 = New HSM300.MyControl
+        Me.MyControl27 = New HSM300.MyControl
         Me.ComboBox3 = New System.Windows.Forms.ComboBox
         Me.CheckBox23 = New System.Windows.Forms.CheckBox
         Me.Pnl_Grop_2 = New System.Windows.Forms.Panel
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Panel22 = New System.Windows.Forms.Panel
         Me.Label2 = New System.Windows.Forms.Label
-        Me.MyControl26 = New My_Control_Library.MyControl
+        Me.MyControl26 = New HSM300.MyControl
         Me.ComboBox2 = New System.Windows.Forms.ComboBox
-        Me.MyControl25 = New My_Control_Library.MyControl
-        Me.MyControl24 = New My_Control_Library.MyControl
+        Me.MyControl25 = New HSM300.MyControl
+        Me.MyControl24 = New HSM300.MyControl
         Me.CheckBox22 = New System.Windows.Forms.CheckBox
         Me.Pnl_Grop_1 = New System.Windows.Forms.Panel
         Me.GroupBox5 = New System.Windows.Forms.GroupBox
         Me.Panel21 = New System.Windows.Forms.Panel
         Me.Label5 = New System.Windows.Forms.Label
         Me.ComboBox5 = New System.Windows.Forms.ComboBox
-        Me.MyControl23 = New My_Control_Library.MyControl
-        Me.MyControl22 = New My_Control_Library.MyControl
-        Me.MyControl21 = New My_Control_Library.MyControl
+        Me.MyControl23 = New HSM300.MyControl
+        Me.MyControl22 = New HSM300.MyControl
+        Me.MyControl21 = New HSM300.MyControl
         Me.CheckBox21 = New System.Windows.Forms.CheckBox
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.GroupBox6 = New System.Windows.Forms.GroupBox
-        Me.MyControl3 = New My_Control_Library.MyControl
-        Me.MyControl1 = New My_Control_Library.MyControl
+        Me.MyControl3 = New HSM300.MyControl
+        Me.MyControl1 = New HSM300.MyControl
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Panel7 = New System.Windows.Forms.Panel
-        Me.MyControl6 = New My_Control_Library.MyControl
-        Me.MyControl5 = New My_Control_Library.MyControl
+        Me.MyControl6 = New HSM300.MyControl
+        Me.MyControl5 = New HSM300.MyControl
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Panel8.SuspendLayout()
         Me.Pnl_Grop_4.SuspendLayout()
@@ -145,7 +145,7 @@ Partial Class Frm_Bus
         Me.MyControl32.CTrackValue_init = 0
         Me.MyControl32.CUnit = "s"
         Me.MyControl32.CUnit_init = "V"
-        Me.MyControl32.CViewStyle = My_Control_Library.MyControl.CVType.显示时间
+        Me.MyControl32.CViewStyle = HSM300.MyControl.CVType.显示时间
         resources.ApplyResources(Me.MyControl32, "MyControl32")
         Me.MyControl32.Name = "MyControl32"
         '
@@ -165,7 +165,7 @@ Partial Class Frm_Bus
         Me.MyControl31.CTrackValue_init = 0
         Me.MyControl31.CUnit = "%"
         Me.MyControl31.CUnit_init = "Hz"
-        Me.MyControl31.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl31.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl31, "MyControl31")
         Me.MyControl31.Name = "MyControl31"
         '
@@ -185,7 +185,7 @@ Partial Class Frm_Bus
         Me.MyControl30.CTrackValue_init = 0
         Me.MyControl30.CUnit = "%"
         Me.MyControl30.CUnit_init = "Hz"
-        Me.MyControl30.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl30.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl30, "MyControl30")
         Me.MyControl30.Name = "MyControl30"
         '
@@ -250,7 +250,7 @@ Partial Class Frm_Bus
         Me.MyControl29.CTrackValue_init = 0
         Me.MyControl29.CUnit = "s"
         Me.MyControl29.CUnit_init = "V"
-        Me.MyControl29.CViewStyle = My_Control_Library.MyControl.CVType.显示时间
+        Me.MyControl29.CViewStyle = HSM300.MyControl.CVType.显示时间
         resources.ApplyResources(Me.MyControl29, "MyControl29")
         Me.MyControl29.Name = "MyControl29"
         '
@@ -270,7 +270,7 @@ Partial Class Frm_Bus
         Me.MyControl28.CTrackValue_init = 0
         Me.MyControl28.CUnit = "%"
         Me.MyControl28.CUnit_init = "Hz"
-        Me.MyControl28.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl28.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl28, "MyControl28")
         Me.MyControl28.Name = "MyControl28"
         '
@@ -290,7 +290,7 @@ Partial Class Frm_Bus
         Me.MyControl27.CTrackValue_init = 0
         Me.MyControl27.CUnit = "%"
         Me.MyControl27.CUnit_init = "Hz"
-        Me.MyControl27.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl27.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl27, "MyControl27")
         Me.MyControl27.Name = "MyControl27"
         '
@@ -355,7 +355,7 @@ Partial Class Frm_Bus
         Me.MyControl26.CTrackValue_init = 0
         Me.MyControl26.CUnit = "s"
         Me.MyControl26.CUnit_init = "V"
-        Me.MyControl26.CViewStyle = My_Control_Library.MyControl.CVType.显示时间
+        Me.MyControl26.CViewStyle = HSM300.MyControl.CVType.显示时间
         resources.ApplyResources(Me.MyControl26, "MyControl26")
         Me.MyControl26.Name = "MyControl26"
         '
@@ -382,7 +382,7 @@ Partial Class Frm_Bus
         Me.MyControl25.CTrackValue_init = 0
         Me.MyControl25.CUnit = "%"
         Me.MyControl25.CUnit_init = "V"
-        Me.MyControl25.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl25.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl25, "MyControl25")
         Me.MyControl25.Name = "MyControl25"
         '
@@ -402,7 +402,7 @@ Partial Class Frm_Bus
         Me.MyControl24.CTrackValue_init = 0
         Me.MyControl24.CUnit = "%"
         Me.MyControl24.CUnit_init = "V"
-        Me.MyControl24.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl24.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl24, "MyControl24")
         Me.MyControl24.Name = "MyControl24"
         '
@@ -467,7 +467,7 @@ Partial Class Frm_Bus
         Me.MyControl23.CTrackValue_init = 0
         Me.MyControl23.CUnit = "s"
         Me.MyControl23.CUnit_init = "V"
-        Me.MyControl23.CViewStyle = My_Control_Library.MyControl.CVType.显示时间
+        Me.MyControl23.CViewStyle = HSM300.MyControl.CVType.显示时间
         resources.ApplyResources(Me.MyControl23, "MyControl23")
         Me.MyControl23.Name = "MyControl23"
         '
@@ -487,7 +487,7 @@ Partial Class Frm_Bus
         Me.MyControl22.CTrackValue_init = 0
         Me.MyControl22.CUnit = "%"
         Me.MyControl22.CUnit_init = "V"
-        Me.MyControl22.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl22.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl22, "MyControl22")
         Me.MyControl22.Name = "MyControl22"
         '
@@ -507,7 +507,7 @@ Partial Class Frm_Bus
         Me.MyControl21.CTrackValue_init = 0
         Me.MyControl21.CUnit = "%"
         Me.MyControl21.CUnit_init = "V"
-        Me.MyControl21.CViewStyle = My_Control_Library.MyControl.CVType.百分比显示
+        Me.MyControl21.CViewStyle = HSM300.MyControl.CVType.百分比显示
         resources.ApplyResources(Me.MyControl21, "MyControl21")
         Me.MyControl21.Name = "MyControl21"
         '
@@ -554,7 +554,7 @@ Partial Class Frm_Bus
         Me.MyControl3.CTrackValue_init = 0
         Me.MyControl3.CUnit = "Hz"
         Me.MyControl3.CUnit_init = "CUnit_init"
-        Me.MyControl3.CViewStyle = My_Control_Library.MyControl.CVType.正常显示
+        Me.MyControl3.CViewStyle = HSM300.MyControl.CVType.正常显示
         resources.ApplyResources(Me.MyControl3, "MyControl3")
         Me.MyControl3.Name = "MyControl3"
         '
@@ -574,7 +574,7 @@ Partial Class Frm_Bus
         Me.MyControl1.CTrackValue_init = 0
         Me.MyControl1.CUnit = "V"
         Me.MyControl1.CUnit_init = "CUnit_init"
-        Me.MyControl1.CViewStyle = My_Control_Library.MyControl.CVType.正常显示
+        Me.MyControl1.CViewStyle = HSM300.MyControl.CVType.正常显示
         resources.ApplyResources(Me.MyControl1, "MyControl1")
         Me.MyControl1.Name = "MyControl1"
         '
@@ -622,7 +622,7 @@ Partial Class Frm_Bus
         Me.MyControl6.CTrackValue_init = 0
         Me.MyControl6.CUnit = "V"
         Me.MyControl6.CUnit_init = "CUnit_init"
-        Me.MyControl6.CViewStyle = My_Control_Library.MyControl.CVType.正常显示
+        Me.MyControl6.CViewStyle = HSM300.MyControl.CVType.正常显示
         resources.ApplyResources(Me.MyControl6, "MyControl6")
         Me.MyControl6.Name = "MyControl6"
         '
@@ -642,7 +642,7 @@ Partial Class Frm_Bus
         Me.MyControl5.CTrackValue_init = 0
         Me.MyControl5.CUnit = "V"
         Me.MyControl5.CUnit_init = "CUnit_init"
-        Me.MyControl5.CViewStyle = My_Control_Library.MyControl.CVType.正常显示
+        Me.MyControl5.CViewStyle = HSM300.MyControl.CVType.正常显示
         resources.ApplyResources(Me.MyControl5, "MyControl5")
         Me.MyControl5.Name = "MyControl5"
         '
@@ -693,47 +693,47 @@ Partial Class Frm_Bus
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel24 As System.Windows.Forms.Panel
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents MyControl32 As My_Control_Library.MyControl
-    Friend WithEvents MyControl31 As My_Control_Library.MyControl
-    Friend WithEvents MyControl30 As My_Control_Library.MyControl
+    Friend WithEvents MyControl32 As HSM300.MyControl
+    Friend WithEvents MyControl31 As HSM300.MyControl
+    Friend WithEvents MyControl30 As HSM300.MyControl
     Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents CheckBox24 As System.Windows.Forms.CheckBox
     Friend WithEvents Pnl_Grop_3 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel23 As System.Windows.Forms.Panel
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents MyControl29 As My_Control_Library.MyControl
-    Friend WithEvents MyControl28 As My_Control_Library.MyControl
-    Friend WithEvents MyControl27 As My_Control_Library.MyControl
+    Friend WithEvents MyControl29 As HSM300.MyControl
+    Friend WithEvents MyControl28 As HSM300.MyControl
+    Friend WithEvents MyControl27 As HSM300.MyControl
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents CheckBox23 As System.Windows.Forms.CheckBox
     Friend WithEvents Pnl_Grop_2 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel22 As System.Windows.Forms.Panel
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents MyControl26 As My_Control_Library.MyControl
+    Friend WithEvents MyControl26 As HSM300.MyControl
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents MyControl25 As My_Control_Library.MyControl
-    Friend WithEvents MyControl24 As My_Control_Library.MyControl
+    Friend WithEvents MyControl25 As HSM300.MyControl
+    Friend WithEvents MyControl24 As HSM300.MyControl
     Friend WithEvents CheckBox22 As System.Windows.Forms.CheckBox
     Friend WithEvents Pnl_Grop_1 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel21 As System.Windows.Forms.Panel
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
-    Friend WithEvents MyControl23 As My_Control_Library.MyControl
-    Friend WithEvents MyControl22 As My_Control_Library.MyControl
-    Friend WithEvents MyControl21 As My_Control_Library.MyControl
+    Friend WithEvents MyControl23 As HSM300.MyControl
+    Friend WithEvents MyControl22 As HSM300.MyControl
+    Friend WithEvents MyControl21 As HSM300.MyControl
     Friend WithEvents CheckBox21 As System.Windows.Forms.CheckBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
-    Friend WithEvents MyControl3 As My_Control_Library.MyControl
-    Friend WithEvents MyControl1 As My_Control_Library.MyControl
+    Friend WithEvents MyControl3 As HSM300.MyControl
+    Friend WithEvents MyControl1 As HSM300.MyControl
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
-    Friend WithEvents MyControl6 As My_Control_Library.MyControl
-    Friend WithEvents MyControl5 As My_Control_Library.MyControl
+    Friend WithEvents MyControl6 As HSM300.MyControl
+    Friend WithEvents MyControl5 As HSM300.MyControl
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
 End Class
