@@ -60,7 +60,6 @@ Module HMC6MainF
         ReadConfig = True
     End Function
     Private Sub Config_string_addr_init()
-        Dim Config_Addr As UInt16 = 0
     End Sub
     ''' <summary>
     ''' Writes only indexes where the edited IndataConfig differs from the device copy in ModConfig.
@@ -158,7 +157,7 @@ Module HMC6MainF
             InitValue(0) = SCM101_STR
         Case 3
             If ContorlType = SCM101_TYPE Then
-                If ReadWriteData(ModAddr, 3, 0, 96, 0) = False Then WorkNum = 0 : Exit Sub
+                If ReadWriteData(ModAddr, 3, 0, RealData_PY1, 0) = False Then WorkNum = 0 : Exit Sub
                 ' The first 9 polled registers also go to BitData.
                 BitData = New UInt16(8) {}
                 For i As Integer = 0 To 8
@@ -171,24 +170,23 @@ Module HMC6MainF
                 ' These 17 values refresh ModConfig 75-91 from the same InData positions.
                 ' IndataConfig is left alone, so operator edits survive polling.
                 If ReadWriteData(ModAddr, 3, 1400, 17, 0) = False Then WorkNum = 0 : Exit Sub
-                For i As Integer = 0 To CONFIG_PYMAX - 76
-                    ModConfig(75 + i) = InData(75 + i)
+                For i As Integer = 0 To CONFIG_PYMAX - CONFIG_PY4 - 1
+                    ModConfig(CONFIG_PY4 + i) = InData(CONFIG_PY4 + i)
                 Next
             End If
 
             Select Case Tag_treeview
                 Case &H103000 '版本信息
-                    If ContorlType <> SCM101_TYPE Then GoTo xxx
-                    ' &H40 equals CONFIG_PY3 and 11 equals CONFIG_PY4 - CONFIG_PY3, so this
-                    ' refreshes the 1300 block in place.
+                    If ContorlType <> SCM101_TYPE Then GoTo PageReadDone
+                    ' 11 equals CONFIG_PY4 - CONFIG_PY3, so this refreshes the 1300 block in place.
                     If ReadWriteData(ModAddr, 3, 1300, 11, 0) = False Then WorkNum = 0 : Exit Sub
                     For i As Integer = 0 To 10
-                        ModConfig(&H40 + i) = InData(&H40 + i)
+                        ModConfig(CONFIG_PY3 + i) = InData(CONFIG_PY3 + i)
                     Next
                 Case &H110000 '历史记录查看
-                    If ContorlType <> SCM101_TYPE Then GoTo xxx
+                    If ContorlType <> SCM101_TYPE Then GoTo PageReadDone
                 Case &H120000 '系统调整
-                    If ContorlType <> SCM101_TYPE Then GoTo xxx
+                    If ContorlType <> SCM101_TYPE Then GoTo PageReadDone
                     If ContorlType = SCM101_TYPE Then
                         If ReadWriteData(ModAddr, 3, 9000, JZ_PY4, 0) = False Then WorkNum = 0 : Exit Sub
                         For i As Integer = 0 To JZ_PY4 - 1
@@ -197,7 +195,7 @@ Module HMC6MainF
                     End If
                 Case Else
             End Select
-xxx:
+PageReadDone:
             ' Steps 2 and 3 repeat as the normal poll, and only a pending remote command moves on
             ' to step 4.
             If WorkNum = 3 And ComCmd.RemoteControl = 0 Then WorkNum = 2
@@ -309,10 +307,10 @@ xxx:
             If OperatePower = 1 Or OperatePower = 3 Or OperatePower = 4 Or OperatePower = 5 Then    '权限
                 For i As Integer = 0 To JZDataBuf.Length - 1
                     ' &HFFFF marks an entry that is not written. The register is the low 16 bits
-                    ' of WriteJZData plus i, e.g. 9000 + 3 = 9003, and a sum above 65535 makes
-                    ' CUShort throw OverflowException.
+                    ' of WriteJZData plus i, e.g. 9000 + 3 = 9003, and a sum above 65535 throws
+                    ' OverflowException.
                     If JZDataBuf(i) <> &HFFFF Then
-                        If ReadWriteData(0, 6, CUShort((ComCmd.WriteJZData And &HFFFF) + i), CUShort(JZDataBuf(i)), 0) = False Then WorkNum = 0 : ComCmd.WriteJZData = 0 : Exit Sub
+                        If ReadWriteData(0, 6, (ComCmd.WriteJZData And &HFFFF) + i, JZDataBuf(i), 0) = False Then WorkNum = 0 : ComCmd.WriteJZData = 0 : Exit Sub
                     End If
                 Next
             End If
