@@ -8,7 +8,7 @@ Public Class Frm_Bus
     ''' 1 is rated voltage, slot 2 rated frequency.
     ''' </summary>
     Dim Start_Add As Integer = 0
-    Private Sub Frm_Mains_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+    Private Sub Frm_Bus_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' The flag requests one read (1) or write (2) and is cleared afterwards so the request
         ' runs only once.
         If Define.ReadWriteFlag = 1 Then
@@ -18,11 +18,11 @@ Public Class Frm_Bus
         End If
         Define.ReadWriteFlag = 0
     End Sub
-    Private Sub Frm_Mains_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_Bus_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Edits are copied back to the table on close, even without a write request.
         Call WriteValue()
     End Sub
-    Private Sub Frm_Mains_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Bus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The list must be filled before ReadValue sets SelectedIndex. If InitValue(1) is neither
         ' 0 nor 1 the list stays empty and that assignment fails into the error message.
         ComboBox1.Items.Clear()

@@ -4,7 +4,7 @@ Public Class Frm_Gens
     ''' protection group takes four slots: enable, threshold, return, delay, starting at +6, +10,
     ''' +14 and +18.
     ''' </summary>
-    Dim Start_Add As Integer = 28
+    Dim Start_Add As Integer = CONFIG_PY1
 
     Private Sub Frm_Gens_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' ReadWriteFlag asks for one load (1) or save (2) when the Enabled state changes. It is
@@ -114,31 +114,31 @@ Public Class Frm_Gens
 
     Private Sub WriteValue()
         Try
-            ' CType to UInt16 throws outside 0 to 65535, for example an index of -1. That ends the
-            ' save at that slot.
-            IndataConfig(Start_Add + 0) = CType(ComboBox1.SelectedIndex, UInt16)
+            ' A value outside 0 to 65535, for example an index of -1, throws on the way to UInt16.
+            ' That ends the save at that slot.
+            IndataConfig(Start_Add + 0) = ComboBox1.SelectedIndex
 
-            IndataConfig(Start_Add + 1) = CType(MyControl1.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 2) = CType(MyControl3.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 4) = CType(MyControl5.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 5) = CType(MyControl6.CTrackValue, UInt16)
+            IndataConfig(Start_Add + 1) = MyControl1.CTrackValue
+            IndataConfig(Start_Add + 2) = MyControl3.CTrackValue
+            IndataConfig(Start_Add + 4) = MyControl5.CTrackValue
+            IndataConfig(Start_Add + 5) = MyControl6.CTrackValue
             IndataConfig(Start_Add + 3) = IIf(CheckBox1.Checked, 1, 0)
 
-            IndataConfig(Start_Add + 7) = CType(MyControl21.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 8) = CType(MyControl22.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 9) = CType(MyControl23.CTrackValue, UInt16)
+            IndataConfig(Start_Add + 7) = MyControl21.CTrackValue
+            IndataConfig(Start_Add + 8) = MyControl22.CTrackValue
+            IndataConfig(Start_Add + 9) = MyControl23.CTrackValue
 
-            IndataConfig(Start_Add + 11) = CType(MyControl24.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 12) = CType(MyControl25.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 13) = CType(MyControl26.CTrackValue, UInt16)
+            IndataConfig(Start_Add + 11) = MyControl24.CTrackValue
+            IndataConfig(Start_Add + 12) = MyControl25.CTrackValue
+            IndataConfig(Start_Add + 13) = MyControl26.CTrackValue
 
-            IndataConfig(Start_Add + 15) = CType(MyControl27.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 16) = CType(MyControl28.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 17) = CType(MyControl29.CTrackValue, UInt16)
+            IndataConfig(Start_Add + 15) = MyControl27.CTrackValue
+            IndataConfig(Start_Add + 16) = MyControl28.CTrackValue
+            IndataConfig(Start_Add + 17) = MyControl29.CTrackValue
 
-            IndataConfig(Start_Add + 19) = CType(MyControl30.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 20) = CType(MyControl31.CTrackValue, UInt16)
-            IndataConfig(Start_Add + 21) = CType(MyControl32.CTrackValue, UInt16)
+            IndataConfig(Start_Add + 19) = MyControl30.CTrackValue
+            IndataConfig(Start_Add + 20) = MyControl31.CTrackValue
+            IndataConfig(Start_Add + 21) = MyControl32.CTrackValue
 
             IndataConfig(Start_Add + 6) = IIf(CheckBox21.Checked, 1, 0)
             IndataConfig(Start_Add + 10) = IIf(CheckBox22.Checked, 1, 0)
