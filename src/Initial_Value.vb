@@ -227,7 +227,7 @@ Module Initial_Value
 
 
         '模拟量设置
-        ReDim GetName(91)
+        ReDim GetName(CONFIG_PYMAX - 1)
 
         ' AddNum starts at 0 as an Integer default, so the first section covers 0 to 27.
         If InitValue(1) = 0 Then    '中文显示
@@ -266,7 +266,7 @@ Module Initial_Value
 
             ' The bus section repeats the genset layout 28 slots higher. A bus field sits at the
             ' genset index + 28. For example, the bus over-voltage threshold is 28 + 7 = 35.
-            AddNum = 28
+            AddNum = CONFIG_PY1
             GetName(AddNum + 0) = "交流供电模式"
             GetName(AddNum + 1) = "额定电压(V)"
             GetName(AddNum + 2) = "额定频率(Hz)"
@@ -301,7 +301,7 @@ Module Initial_Value
 
             ' Communication section, slots 56 to 63. Slot 57 is the module address and slot 60 the
             ' stop bit.
-            AddNum = 56
+            AddNum = CONFIG_PY2
             GetName(AddNum + 0) = "保留"
             GetName(AddNum + 1) = "模块地址"
             GetName(AddNum + 2) = "保留"
@@ -313,7 +313,7 @@ Module Initial_Value
 
             ' Slots 64 to 74. This section is 11 wide, which is why the next one starts at 75
             ' rather than 72.
-            AddNum = 64
+            AddNum = CONFIG_PY3
             GetName(AddNum + 0) = "Tp"
             GetName(AddNum + 1) = "保留"
             GetName(AddNum + 2) = "保留"
@@ -328,8 +328,8 @@ Module Initial_Value
 
 
             ' The synchronising section runs from 75 to 91. 75 + 16 = 91 is the last index allowed
-            ' by ReDim GetName(91).
-            AddNum = 75
+            ' by ReDim GetName(CONFIG_PYMAX - 1).
+            AddNum = CONFIG_PY4
             GetName(AddNum + 0) = "调速最大脉宽"
             GetName(AddNum + 1) = "调速间隔"
             GetName(AddNum + 2) = "调速脉宽增益"
@@ -383,7 +383,7 @@ Module Initial_Value
 
             '------------------------------------------------------------------------------------
             'BUS 电压限制设置 
-            AddNum = 28
+            AddNum = CONFIG_PY1
             GetName(AddNum + 0) = "AC System"
             GetName(AddNum + 1) = "Rated Voltage(V)"
             GetName(AddNum + 2) = "Rated Frequency(Hz)"
@@ -413,7 +413,7 @@ Module Initial_Value
             GetName(AddNum + 26) = "Reserved"
             GetName(AddNum + 27) = "Reserved"
             '------------------------------------------------------------------------------------
-            AddNum = 56
+            AddNum = CONFIG_PY2
             GetName(AddNum + 0) = "Reserved"
             GetName(AddNum + 1) = "Slave ID"
             GetName(AddNum + 2) = "Reserved"
@@ -423,7 +423,7 @@ Module Initial_Value
             GetName(AddNum + 6) = "Reserved"
             GetName(AddNum + 7) = "Reserved"
             '------------------------------------------------------------------------------------
-            AddNum = 64
+            AddNum = CONFIG_PY3
             GetName(AddNum + 0) = "Tp"
             GetName(AddNum + 1) = "Reserved"
             GetName(AddNum + 2) = "Reserved"
@@ -436,7 +436,7 @@ Module Initial_Value
             GetName(AddNum + 9) = "Reserved"
             GetName(AddNum + 10) = "Reserved"
 
-            AddNum = 75
+            AddNum = CONFIG_PY4
             GetName(AddNum + 0) = "Max. Speed Regulation Pulse Width"
             GetName(AddNum + 1) = "Speed Regulation Interval"
             GetName(AddNum + 2) = "Speed Regulation Pulse Width Gain"
@@ -470,7 +470,7 @@ Module Initial_Value
 
         ' Reallocating clears any values read earlier. Callers should load settings from the
         ' device only after this runs.
-        ReDim InitConfig(91)
+        ReDim InitConfig(CONFIG_PYMAX - 1)
 
         '模拟量设置
         '------------------------------------------------------------------------------------
@@ -520,7 +520,7 @@ Module Initial_Value
 
         ' The bus defaults copy the genset defaults value for value. Changing one side leaves the
         ' other at the old figure.
-        AddNum = 28
+        AddNum = CONFIG_PY1
         InitConfig(AddNum + 0) = 0
         InitConfig(AddNum + 1) = 400
         InitConfig(AddNum + 2) = 5000
@@ -553,7 +553,7 @@ Module Initial_Value
         InitConfig(AddNum + 26) = 0
         InitConfig(AddNum + 27) = 0
 
-        AddNum = 56
+        AddNum = CONFIG_PY2
         InitConfig(AddNum + 0) = 0
         ' Slot 57 is the module address, and it defaults to 1.
         InitConfig(AddNum + 1) = 1
@@ -564,7 +564,7 @@ Module Initial_Value
         InitConfig(AddNum + 6) = 0
         InitConfig(AddNum + 7) = 0
 
-        AddNum = 64
+        AddNum = CONFIG_PY3
         ' Slot 64 (Tp) defaults to 10. Every other slot up to 74 is 0.
         InitConfig(AddNum + 0) = 10
         InitConfig(AddNum + 1) = 0
@@ -580,7 +580,7 @@ Module Initial_Value
 
         ' Slots 75 to 91 are in the same order as the labels in Fun_Name_init. The trailing notes
         ' match the English names.
-        AddNum = 75
+        AddNum = CONFIG_PY4
         InitConfig(AddNum + 0) = 500     'Max. Speed Regulation Pulse Width
         InitConfig(AddNum + 1) = 500      'Speed Regulation Interval
         InitConfig(AddNum + 2) = 100      'Speed Regulation Pulse/Width Gain
@@ -610,26 +610,25 @@ Module Initial_Value
         ReDim ActionType(143)
 
         Dim i As Integer
-        i = 16
 
         For i = 16 To 31
-            ActionType(i) = CByte(5)
+            ActionType(i) = 5
         Next i
 
         ' 32 to 47 is the word holding the genset and bus over/under voltage and frequency labels.
         ' It is the only range given type 2.
         For i = 32 To 47
-            ActionType(i) = CByte(2)
+            ActionType(i) = 2
         Next i
 
         For i = 48 To 63
-            ActionType(i) = CByte(5)
+            ActionType(i) = 5
         Next i
 
         ' Entries 64 to 143 cover words 4 to 8. These are set in one loop, so a different action
         ' for any of those words needs its own range here.
         For i = 64 To 143
-            ActionType(i) = CByte(5)
+            ActionType(i) = 5
         Next i
 
     End Sub
